@@ -75,9 +75,7 @@ Public Class LABTestHeading
             THeading.Text = String.Empty
             Detail.Text = "-- NA --"
             Me.THeading.Focus()
-            ' Text plus a number is numeric addition here, so a code of "07" displays as "8" with
-            ' no leading zero.
-            LID.Text = LID.Text + 1
+            LID.Text = Format(LID.Text + 1, "00")
         End If
         labdisplay.ModifyToolStripButton.Enabled = True
         labdisplay.DeleteToolStripButton.Enabled = True

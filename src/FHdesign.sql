@@ -1,0 +1,6 @@
+CREATE TABLE IF NOT EXISTS FHdesign (
+    FHHeadID INTEGER PRIMARY KEY,
+    FHHeading TEXT NOT NULL,
+    FHDetail TEXT,
+    FHType INTEGER
+);
