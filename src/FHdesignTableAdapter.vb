@@ -13,6 +13,7 @@ Namespace DSTableAdapters
             Dim Folder As String = AppDomain.CurrentDomain.BaseDirectory
             Dim Connection As New SqliteConnection("Data Source=" & IO.Path.Combine(Folder, "VeldaBex.db"))
             Adapter = New SqliteDataAdapter("SELECT * FROM FHdesign", Connection)
+            ' The builder gives the adapter its INSERT, UPDATE and DELETE commands.
             Dim Builder As New SqliteCommandBuilder(Adapter)
             Connection.Open()
             Using Schema As New SqliteCommand(IO.File.ReadAllText(IO.Path.Combine(Folder, "FHdesign.sql")), Connection)

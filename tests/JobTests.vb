@@ -32,6 +32,13 @@ Public Class JobTests
         Call New DSTableAdapters.FHdesignTableAdapter().Update(Data.FHdesign)
     End Sub
 
+    ''' <summary>Opens the list and clicks New on it.</summary>
+    Private Function OpenNew() As LABTestHeading
+        Forms.labdisplay.Show()
+        Forms.labdisplay.NewToolStripButton.PerformClick()
+        Return Forms.LABTestHeading
+    End Function
+
     ''' <summary>Clicks the button and answers the message boxes it raises; returns what they said.</summary>
     Private Function Click(ByVal Button As Button) As List(Of String)
         Dim Said As New List(Of String)
@@ -80,9 +87,7 @@ Public Class JobTests
 
     <Fact>
     Public Sub Add_StoresTheHead_AndShowsTheNextCode()
-        Forms.labdisplay.Show()
-        Forms.labdisplay.NewToolStripButton.PerformClick()
-        Dim Heading As LABTestHeading = Forms.LABTestHeading
+        Dim Heading As LABTestHeading = OpenNew()
         Assert.Equal("01", Heading.LID.Text)
         Heading.THeading.Text = "Haematology"
 
@@ -146,9 +151,7 @@ Public Class JobTests
 
     <Fact>
     Public Sub Save_WithEmptyTestType_AsksForIt_AndStoresNothing()
-        Forms.labdisplay.Show()
-        Forms.labdisplay.NewToolStripButton.PerformClick()
-        Assert.Equal({"Please Fill Test Type !!!"}, Click(Forms.LABTestHeading.Save))
+        Assert.Equal({"Please Fill Test Type !!!"}, Click(OpenNew().Save))
         Assert.Empty(Stored().Rows)
     End Sub
 
@@ -163,9 +166,7 @@ Public Class JobTests
 
     <Fact>
     Public Sub Details_PlaceholderClearsOnFocus_AndComesBackWhenLeftEmpty()
-        Forms.labdisplay.Show()
-        Forms.labdisplay.NewToolStripButton.PerformClick()
-        Dim Heading As LABTestHeading = Forms.LABTestHeading
+        Dim Heading As LABTestHeading = OpenNew()
         Heading.Detail.Focus()
         Assert.Equal("", Heading.Detail.Text)
         Heading.THeading.Focus()
