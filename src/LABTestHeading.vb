@@ -31,21 +31,25 @@ Public Class LABTestHeading
             LID.Text = labdisplay.DS.GenerateID("FHdesign", "FHHeadID")
         End If
     End Sub
-    Private Sub Newenntry()
+    Private Function Newenntry() As Boolean
         Try
             Dim DR As DataRow = labdisplay.DS.FHdesign.NewRow()
+            DR(0) = LID.Text
             DR(1) = THeading.Text
             DR(2) = Detail.Text
             DR(3) = 2
 
             labdisplay.DS.FHdesign.Rows.Add(DR)
             labdisplay.FHdesignTableAdapter.Update(labdisplay.DS.FHdesign)
+            Return True
         Catch ex As Exception
             MsgBox(ex.Message)
+            labdisplay.DS.FHdesign.RejectChanges()
+            Return False
 
         End Try
-    End Sub
-    Private Sub Editentry()
+    End Function
+    Private Function Editentry() As Boolean
         Try
             Dim DR As DataRow = labdisplay.DS.FHdesign.Rows.Find(G.od)
 
@@ -53,11 +57,14 @@ Public Class LABTestHeading
             DR(2) = Detail.Text
 
             labdisplay.FHdesignTableAdapter.Update(labdisplay.DS.FHdesign)
+            Return True
         Catch ex As Exception
             MsgBox(ex.Message)
+            labdisplay.DS.FHdesign.RejectChanges()
+            Return False
 
         End Try
-    End Sub
+    End Function
 
     Private Sub Save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Save.Click
         If THeading.Text = String.Empty Then
@@ -66,11 +73,11 @@ Public Class LABTestHeading
             Exit Sub
         End If
         If G.FD = 1 Then
-            Editentry()
+            If Not Editentry() Then Exit Sub
             MsgBox("Record Updated")
             Me.Dispose()
         Else
-            Newenntry()
+            If Not Newenntry() Then Exit Sub
             MsgBox("Record Successfully saved")
             THeading.Text = String.Empty
             Detail.Text = "-- NA --"

@@ -21,12 +21,12 @@ Public Class labdisplay
 
     Private Sub ModifyToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ModifyToolStripButton.Click
         G.FD = 1
-        G.od = DataGridView1.CurrentRow.Cells(0).Value
+        G.od = BindingContext(DS, "FHdesign").Current(0)
         LABTestHeading.Show()
     End Sub
 
     Private Sub DeleteToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteToolStripButton.Click
-        DS.FHdesign.Rows.Find(DataGridView1.CurrentRow.Cells(0).Value).Delete()
+        DS.FHdesign.Rows.Find(BindingContext(DS, "FHdesign").Current(0)).Delete()
         FHdesignTableAdapter.Update(DS.FHdesign)
         EnableRows()
     End Sub

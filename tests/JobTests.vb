@@ -99,6 +99,40 @@ Public Class JobTests
         Assert.Equal("", Heading.THeading.Text)
         Assert.Equal(1, Forms.labdisplay.DataGridView1.Rows.Count)
         Assert.True(Forms.labdisplay.ModifyToolStripButton.Enabled)
+
+        ' Delete with no row clicked takes the head just added; its code is then shown again and stored as the key.
+        Forms.labdisplay.DeleteToolStripButton.PerformClick()
+        Heading.Cancel.PerformClick()
+        Heading = OpenNew()
+        Heading.THeading.Text = "Serology"
+        Click(Heading.Save)
+        Assert.Equal(1, Stored().Rows(0)(0))
+    End Sub
+
+    <Fact>
+    Public Sub Save_ThatTheDatabaseRefuses_ShowsOnlyItsError_AndKeepsTheEntry()
+        ' Another user of the database takes code 01 meanwhile
+        Dim Heading As LABTestHeading = OpenNew()
+        Store("Serology")
+        Heading.THeading.Text = "Haematology"
+        Assert.Equal(1, Click(Heading.Save).Count)
+        Assert.Equal("01", Heading.LID.Text)
+        Assert.Equal("Haematology", Heading.THeading.Text)
+        Assert.Empty(Forms.labdisplay.DS.FHdesign.Rows)
+
+        ' An update of a head that another user deleted meanwhile
+        Heading.Cancel.PerformClick()
+        Forms.labdisplay.Close()
+        Forms.labdisplay.Show()
+        Forms.labdisplay.ModifyToolStripButton.PerformClick()
+        Dim Elsewhere As DataTable = Stored()
+        Elsewhere.Rows(0).Delete()
+        Call New DSTableAdapters.FHdesignTableAdapter().Update(Elsewhere)
+        Heading = Forms.LABTestHeading
+        Heading.THeading.Text = "Blood"
+        Assert.Equal(1, Click(Heading.Save).Count)
+        Assert.False(Heading.IsDisposed)
+        Assert.Equal("Serology", Forms.labdisplay.DS.FHdesign.Rows(0)(1))
     End Sub
 
     <Fact>
