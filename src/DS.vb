@@ -1,6 +1,6 @@
 ''' <summary>
-''' The lab's DataSet. FHdesign holds the lab test heads: FHHeadID (the auto-numbered key, shown
-''' as the group code), FHHeading (the test type), FHDetail (its details) and FHType.
+''' The lab's DataSet. FHdesign holds the lab test heads: FHHeadID (the key, the group code that
+''' LABTestHeading shows), FHHeading (the test type), FHDetail (its details) and FHType.
 ''' </summary>
 Public Class DS
     Inherits DataSet
@@ -14,8 +14,6 @@ Public Class DS
             .Add("FHDetail", GetType(String))
             .Add("FHType", GetType(Integer))
         End With
-        FHdesign.Columns(0).AutoIncrement = True
-        FHdesign.Columns(0).AutoIncrementSeed = 1
     End Sub
 
     ''' <summary>

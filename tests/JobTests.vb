@@ -27,7 +27,7 @@ Public Class JobTests
     Private Sub Store(ByVal ParamArray Headings() As String)
         Dim Data As New DS
         For Each Heading As String In Headings
-            Data.FHdesign.Rows.Add(Nothing, Heading, "-- NA --", 2)
+            Data.FHdesign.Rows.Add(Data.FHdesign.Rows.Count + 1, Heading, "-- NA --", 2)
         Next
         Call New DSTableAdapters.FHdesignTableAdapter().Update(Data.FHdesign)
     End Sub
