@@ -31,7 +31,7 @@ Public Class LABTestHeading
             LID.Text = labdisplay.DS.GenerateID("FHdesign", "FHHeadID")
         End If
     End Sub
-    Private Function Newenntry() As Boolean
+    Private Function Newentry() As Boolean
         Try
             Dim DR As DataRow = labdisplay.DS.FHdesign.NewRow()
             DR(0) = LID.Text
@@ -77,7 +77,7 @@ Public Class LABTestHeading
             MsgBox("Record Updated")
             Me.Dispose()
         Else
-            If Not Newenntry() Then Exit Sub
+            If Not Newentry() Then Exit Sub
             MsgBox("Record Successfully saved")
             THeading.Text = String.Empty
             Detail.Text = "-- NA --"
