@@ -144,7 +144,7 @@ Public Class BusInfo
             Return _BusPhoneP
         End Get
         Set(ByVal Value As Object)
-            ' CStr turns Nothing into an empty string but throws InvalidCastException on
+            ' CStr keeps Nothing as Nothing but throws InvalidCastException on
             ' DBNull, so database nulls must be handled before assignment. The same applies to
             ' every CStr setter below.
             _BusPhoneP = CStr(Value)
