@@ -1,7 +1,7 @@
 Imports VeldaBex.My.MyProject
 
 ''' <summary>
-''' The jobs of ../shared/JOBS.md, through the program's own forms as it joins them. Each test
+''' What the program does, through its own forms as it joins them. Each test
 ''' starts on a new database beside the program, VeldaBex.db, and reads it back through a fresh
 ''' FHdesignTableAdapter.
 ''' </summary>
